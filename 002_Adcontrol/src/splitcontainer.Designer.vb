@@ -81,6 +81,7 @@ Partial Class splitcontainer
         'DataGridView1
         '
         Me.DataGridView1.AutoGenerateColumns = False
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.RnoDataGridViewTextBoxColumn, Me.StudNameDataGridViewTextBoxColumn, Me.CourseIDDataGridViewTextBoxColumn, Me.CountryIDDataGridViewTextBoxColumn, Me.StateIDDataGridViewTextBoxColumn})
         Me.DataGridView1.DataSource = Me.StudBindingSource

@@ -635,11 +635,26 @@ namespace NotepadApplication2
 		/// </summary>
 		public Form1()
 		{
-			// Only the menu items, the New button and the context menu items get Click handlers;
-			// the Open, Save, Print, Cut, Copy, Paste and Help buttons and the Edit menu items are
-			// built but have no handler wired here.
+			// The Open, Save, Print, Cut, Copy and Paste buttons and the Edit menu items share the
+			// handlers of the same action; the Help button has none.
 			Load += Form1_Load;
 			InitializeComponent();
+			OpenToolStripButton.Click += OpenToolStripMenuItem_Click;
+			SaveToolStripButton.Click += SaveToolStripMenuItem_Click;
+			PrintToolStripButton.Click += PrintToolStripMenuItem_Click;
+			CutToolStripButton.Click += CutToolStripMenuItem1_Click;
+			CopyToolStripButton.Click += CopyToolStripMenuItem1_Click;
+			PasteToolStripButton.Click += PasteToolStripMenuItem1_Click;
+			CutToolStripMenuItem.Click += CutToolStripMenuItem1_Click;
+			CopyToolStripMenuItem.Click += CopyToolStripMenuItem1_Click;
+			PasteToolStripMenuItem.Click += PasteToolStripMenuItem1_Click;
+			ExitToolStripMenuItem.Click += ExitToolStripMenuItem_Click;
+			PrintDocument1.PrintPage += PrintDocument1_PrintPage;
+		}
+
+		private void ExitToolStripMenuItem_Click(object sender, EventArgs e)
+		{
+			Close();
 		}
 
 
@@ -695,11 +710,16 @@ namespace NotepadApplication2
 			PrintDialog1.AllowCurrentPage = true;
 			PrintDialog1.AllowSelection = true;
 			if (PrintDialog1.ShowDialog() == DialogResult.OK) {
-				// The chosen printer settings are copied onto the document before printing; Print
-				// uses whatever PrintPage handler the document has, and none is attached in this
-				// class.
+				// The chosen printer settings are copied onto the document before printing.
 				PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings;
 				PrintDocument1.Print();
+			}
+		}
+
+		private void PrintDocument1_PrintPage(object sender, System.Drawing.Printing.PrintPageEventArgs e)
+		{
+			using (Brush brush = new SolidBrush(RichTextBox1.ForeColor)) {
+				e.Graphics.DrawString(RichTextBox1.Text, RichTextBox1.Font, brush, e.MarginBounds);
 			}
 		}
 
