@@ -712,15 +712,30 @@ namespace NotepadApplication2
 			if (PrintDialog1.ShowDialog() == DialogResult.OK) {
 				// The chosen printer settings are copied onto the document before printing.
 				PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings;
+				printedChars = 0;
 				PrintDocument1.Print();
 			}
 		}
 
+		// How much of the text the pages of the current print have taken so far.
+		private int printedChars;
+
 		private void PrintDocument1_PrintPage(object sender, System.Drawing.Printing.PrintPageEventArgs e)
 		{
+			// The margins are in hundredths of an inch; the text is laid out in points, which is
+			// also the unit that Mono draws printer pages in.
+			e.Graphics.PageUnit = GraphicsUnit.Point;
+			RectangleF area = new RectangleF(e.MarginBounds.X * 0.72f, e.MarginBounds.Y * 0.72f, e.MarginBounds.Width * 0.72f, e.MarginBounds.Height * 0.72f);
+			// Each page takes the whole lines that fit inside its margins, and the next page goes
+			// on from there.
+			string text = RichTextBox1.Text.Substring(printedChars);
+			int chars, lines;
+			e.Graphics.MeasureString(text, RichTextBox1.Font, area.Size, StringFormat.GenericTypographic, out chars, out lines);
 			using (Brush brush = new SolidBrush(RichTextBox1.ForeColor)) {
-				e.Graphics.DrawString(RichTextBox1.Text, RichTextBox1.Font, brush, e.MarginBounds);
+				e.Graphics.DrawString(text.Substring(0, chars), RichTextBox1.Font, brush, area, StringFormat.GenericTypographic);
 			}
+			printedChars += chars;
+			e.HasMorePages = printedChars < RichTextBox1.Text.Length;
 		}
 
 		private void Form1_Load(object sender, EventArgs e)

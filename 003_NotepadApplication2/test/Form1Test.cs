@@ -106,25 +106,27 @@ namespace NotepadApplication2.Tests
         }
 
         [Fact]
-        public void PrintSendsTheTextToThePrinter()
+        public void PrintSendsAllTheTextToThePrinterPageByPage()
         {
             string pdfFolder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF");
             Directory.CreateDirectory(pdfFolder);
             string[] before = Directory.GetFiles(pdfFolder);
-            form.RichTextBox1.Text = "printed text";
+            string[] lines = Enumerable.Range(1, 150).Select(n => "line " + n).ToArray();
+            form.RichTextBox1.Text = string.Join("\n", lines);
             Answer("OK");
             form.PrintToolStripButton.PerformClick();
             string printed = "";
-            for (int wait = 0; wait < 60 && !printed.Contains("printed text"); wait++)
+            for (int wait = 0; wait < 60 && !printed.Contains("line 150"); wait++)
             {
                 Thread.Sleep(500);
+                printed = "";
                 foreach (string pdf in Directory.GetFiles(pdfFolder).Except(before))
                 {
                     Process text = Process.Start(new ProcessStartInfo("pdftotext", "\"" + pdf + "\" -") { UseShellExecute = false, RedirectStandardOutput = true });
                     printed += text.StandardOutput.ReadToEnd();
                 }
             }
-            Assert.Contains("printed text", printed);
+            Assert.Equal(lines, printed.Split(new[] { '\n', '\f' }, StringSplitOptions.RemoveEmptyEntries));
         }
 
         [Fact]
