@@ -787,8 +787,7 @@ namespace NotepadApplication2
 		{
 			// Each click opens a new, modeless instance; earlier ones stay open and are not
 			// tracked.
-			Form2 frm = new Form2();
-			frm.Show();
+			new Form2().Show();
 		}
 	}
 }
